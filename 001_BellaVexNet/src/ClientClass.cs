@@ -1,0 +1,57 @@
+using System;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using BellaVex.Net;
+
+namespace BellaVex.Net
+{
+	public class ClientClass
+	{
+		public void SendMessage(string Ip, int Port, string Message)
+		{
+			if (!checkip(Ip))
+			    throw new IncorrectIPFormatException("IP is not in the right format.");
+			try
+			{
+				byte[] SendingData = null;
+				System.Net.Sockets.TcpClient Client = new System.Net.Sockets.TcpClient();
+				// Encoding.Default is the machine's ANSI code page, so characters it cannot
+				// represent are replaced and the receiver must decode with the same page.
+				SendingData = System.Text.Encoding.Default.GetBytes(Message.ToCharArray());
+				Client.Connect(Ip, Port);
+				Client.GetStream().Write(SendingData, 0, SendingData.Length);
+				Client.Close();
+			}
+			catch (Exception ex0)
+			{
+			    ProjectData.SetProjectError (ex0);
+				throw new IPNotReachableException("Remote IP is not reachable.");
+			}
+		}
+		
+		private bool checkip(string ip)
+		{
+			bool functionReturnValue = false;
+			try
+			{
+				string[] ip4bytes = ip.Split('.');
+				byte[] ip4 = new byte[4];
+
+				// Only the first four parts are parsed, so extra parts like "1.2.3.4.5" pass;
+				// fewer than four throw and return false.
+				for (int i = 0; i <= 3; i++)
+					ip4[i] = Byte.Parse(ip4bytes[i]);
+
+				functionReturnValue = true;
+			}
+			catch (Exception ex0)
+			{
+			    ProjectData.SetProjectError (ex0);
+
+				functionReturnValue = false;
+			    ProjectData.ClearProjectError ();
+			}
+			return functionReturnValue;
+		}
+	}
+}
