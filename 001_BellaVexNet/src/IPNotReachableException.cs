@@ -1,0 +1,9 @@
+namespace BellaVex.Net
+{
+	public class IPNotReachableException : System.ApplicationException
+	{
+		public IPNotReachableException(string msg) : base(msg)
+		{
+		}
+	}
+}

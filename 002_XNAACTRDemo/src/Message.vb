@@ -1,0 +1,3 @@
+Public Class Message
+
+End Class

@@ -1,0 +1,3 @@
+Public Class VirtualWorld
+
+End Class
