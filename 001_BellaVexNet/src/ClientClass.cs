@@ -14,13 +14,15 @@ namespace BellaVex.Net
 			try
 			{
 				byte[] SendingData = null;
-				System.Net.Sockets.TcpClient Client = new System.Net.Sockets.TcpClient();
-				// Encoding.Default is the machine's ANSI code page, so characters it cannot
-				// represent are replaced and the receiver must decode with the same page.
-				SendingData = System.Text.Encoding.Default.GetBytes(Message.ToCharArray());
-				Client.Connect(Ip, Port);
-				Client.GetStream().Write(SendingData, 0, SendingData.Length);
-				Client.Close();
+				using (System.Net.Sockets.TcpClient Client = new System.Net.Sockets.TcpClient())
+				{
+					// Encoding.Default is the machine's ANSI code page, so characters it cannot
+					// represent are replaced and the receiver must decode with the same page.
+					SendingData = System.Text.Encoding.Default.GetBytes(Message.ToCharArray());
+					Client.Connect(Ip, Port);
+					Client.GetStream().Write(SendingData, 0, SendingData.Length);
+					Client.Close();
+				}
 			}
 			catch (Exception ex0)
 			{
