@@ -1,7 +1,5 @@
 using System;
-using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using BellaVex.Net;
 
 namespace BellaVex.Net
 {
