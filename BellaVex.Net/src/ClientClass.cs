@@ -16,7 +16,7 @@ namespace BellaVex.Net
 				{
 					// Encoding.Default is the machine's ANSI code page, so characters it cannot
 					// represent are replaced and the receiver must decode with the same page.
-					SendingData = System.Text.Encoding.Default.GetBytes(Message.ToCharArray());
+					SendingData = System.Text.Encoding.Default.GetBytes(Message);
 					Client.Connect(Ip, Port);
 					Client.GetStream().Write(SendingData, 0, SendingData.Length);
 					Client.Close();
