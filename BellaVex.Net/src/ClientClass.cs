@@ -31,7 +31,6 @@ namespace BellaVex.Net
 		
 		private bool checkip(string ip)
 		{
-			bool functionReturnValue = false;
 			try
 			{
 				string[] ip4bytes = ip.Split('.');
@@ -42,16 +41,14 @@ namespace BellaVex.Net
 				for (int i = 0; i <= 3; i++)
 					ip4[i] = Byte.Parse(ip4bytes[i]);
 
-				functionReturnValue = true;
+				return true;
 			}
 			catch (Exception ex0)
 			{
 			    ProjectData.SetProjectError (ex0);
-
-				functionReturnValue = false;
 			    ProjectData.ClearProjectError ();
+				return false;
 			}
-			return functionReturnValue;
 		}
 	}
 }
