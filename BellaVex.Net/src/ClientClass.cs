@@ -11,12 +11,11 @@ namespace BellaVex.Net
 			    throw new IncorrectIPFormatException("IP is not in the right format.");
 			try
 			{
-				byte[] SendingData = null;
 				using (System.Net.Sockets.TcpClient Client = new System.Net.Sockets.TcpClient())
 				{
 					// Encoding.Default is the machine's ANSI code page, so characters it cannot
 					// represent are replaced and the receiver must decode with the same page.
-					SendingData = System.Text.Encoding.Default.GetBytes(Message);
+					byte[] SendingData = System.Text.Encoding.Default.GetBytes(Message);
 					Client.Connect(Ip, Port);
 					Client.GetStream().Write(SendingData, 0, SendingData.Length);
 					Client.Close();
