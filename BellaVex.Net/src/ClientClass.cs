@@ -18,7 +18,6 @@ namespace BellaVex.Net
 					byte[] SendingData = System.Text.Encoding.Default.GetBytes(Message);
 					Client.Connect(Ip, Port);
 					Client.GetStream().Write(SendingData, 0, SendingData.Length);
-					Client.Close();
 				}
 			}
 			catch (Exception ex0)
