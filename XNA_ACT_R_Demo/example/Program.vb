@@ -34,7 +34,7 @@ Public Class Cube
     End Sub
 
     Public Sub UpdateBoundingSphere() Implements ICollidable.UpdateBoundingSphere
-        sphere = Microsoft.Xna.Framework.BoundingSphere.CreateFromBoundingBox(New BoundingBox(position - Vector3.One, position + Vector3.One))
+        sphere = New BoundingSphere(position, Vector3.One.Length())
     End Sub
 
     Public Property UseBoundingBoxForCollisions() As Boolean Implements ICollidable.UseBoundingBoxForCollisions
